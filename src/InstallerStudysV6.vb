@@ -340,7 +340,7 @@ Public Class InstallerStudysV6
                 Dim shell As New WshShell
                 Dim raccourci As IWshShortcut
                 Dim Bureau As String = System.Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
-                Dim nomRaccourci As String = source.Substring(0, source.Length - 4)
+                Dim nomRaccourci As String = source.Substring(0, source.Length - 5)
                 raccourci = shell.CreateShortcut(Bureau + "\" + nomRaccourci + ".lnk")
                 raccourci.TargetPath = cheminDestination + "\" + source
             raccourci.Save()

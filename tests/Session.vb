@@ -46,9 +46,9 @@ Friend Class Session
     End Sub
 
     Private Sub Repondre(action As Action(Of InstallerStudysV6))
-        Repondues.RemoveWhere(Function(f) Not f.Visible)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Not f.Visible OrElse Not Repondues.Add(f) Then Continue For
+            AddHandler f.VisibleChanged, AddressOf Cachee
             Dim message = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             If TypeOf f Is InstallerStudysV6 Then
                 Fenetre = f
@@ -69,6 +69,11 @@ Friend Class Session
                 f.Close()
             End If
         Next
+    End Sub
+
+    Private Sub Cachee(sender As Object, e As EventArgs)
+        RemoveHandler CType(sender, Form).VisibleChanged, AddressOf Cachee
+        Repondues.Remove(sender)
     End Sub
 
     ' An archive as the site serves it: <nom>.zip holding <nom>/<modele> and <nom>/StudysPlus/.
