@@ -30,19 +30,31 @@ Friend Class Session
         Return Directory.GetDirectories(Travail, "Temp", SearchOption.AllDirectories)
     End Function
 
+    ' Every session runs on this one thread: under Mono, a download's completion is always handed
+    ' to the first thread that ran a window, as it is in the program, which has only that one.
+    Private Shared ReadOnly Programmes As New Concurrent.BlockingCollection(Of Action)
+
+    Shared Sub New()
+        Dim fenetres As New Threading.Thread(Sub()
+                                                 For Each programme In Programmes.GetConsumingEnumerable()
+                                                     programme()
+                                                 Next
+                                             End Sub) With {.IsBackground = True}
+        fenetres.SetApartmentState(Threading.ApartmentState.STA)
+        fenetres.Start()
+    End Sub
+
     Public Sub Lancer(action As Action(Of InstallerStudysV6))
-        Dim programme As New Threading.Thread(
-            Sub()
-                Dim minuterie As New Timer With {.Interval = 50}
-                AddHandler minuterie.Tick, Sub() Repondre(action)
-                minuterie.Start()
-                Global.InstallerStudysV6.My.MyApplication.Main(New String() {})
-                minuterie.Dispose()
-            End Sub)
-        programme.SetApartmentState(Threading.ApartmentState.STA)
-        programme.IsBackground = True
-        programme.Start()
-        Assert.True(programme.Join(60000), "The program did not end; it showed: " + String.Join(" | ", Vus))
+        Dim fin As New Threading.ManualResetEventSlim
+        Programmes.Add(Sub()
+                           Dim minuterie As New Timer With {.Interval = 50}
+                           AddHandler minuterie.Tick, Sub() Repondre(action)
+                           minuterie.Start()
+                           Global.InstallerStudysV6.My.MyApplication.Main(New String() {})
+                           minuterie.Dispose()
+                           fin.Set()
+                       End Sub)
+        Assert.True(fin.Wait(60000), "The program did not end; it showed: " + String.Join(" | ", Vus))
     End Sub
 
     Private Sub Repondre(action As Action(Of InstallerStudysV6))
