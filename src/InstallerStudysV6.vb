@@ -249,7 +249,7 @@ Public Class InstallerStudysV6
         End If
         Try 'Extraction du dossier classeur dans Temp
             ZipFile.ExtractToDirectory(adresseInstallation + "\" + nomClasseur + ".zip", adresseInstallation)
-        Catch ex As exception
+        Catch ex As Exception
                 MessageBox.Show("Erreur lors de l'extraction de l'archive .zip : " + vbCrLf + ex.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 supprimerRepertoire(cheminTemp)
                 Exit Sub
@@ -291,7 +291,7 @@ Public Class InstallerStudysV6
                     End If
                     cheminArchiveClasseur = adresseInstallation + "\" + nomClasseur + "\" + source
                     My.Computer.FileSystem.CopyFile(cheminArchiveClasseur, cheminEnregistrementClasseur)
-                Catch ex2 As exception
+                Catch ex2 As Exception
                         MessageBox.Show("Erreur lors de l'installation du modèle : " + vbCrLf + ex2.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         supprimerRepertoire(cheminTemp)
                         Exit Sub
@@ -322,7 +322,7 @@ Public Class InstallerStudysV6
                     End If
                     cheminArchiveClasseur = adresseInstallation + "\" + nomClasseur + "\" + source
                     My.Computer.FileSystem.CopyFile(cheminArchiveClasseur, cheminEnregistrementClasseur)
-                Catch ex2 As exception
+                Catch ex2 As Exception
                         MessageBox.Show("Erreur lors de l'installation du modèle : " + vbCrLf + ex2.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                         supprimerRepertoire(cheminTemp)
                         Exit Sub
@@ -344,7 +344,7 @@ Public Class InstallerStudysV6
                 raccourci = shell.CreateShortcut(Bureau + "\" + nomRaccourci + ".lnk")
                 raccourci.TargetPath = cheminDestination + "\" + source
             raccourci.Save()
-            Catch ex As exception
+            Catch ex As Exception
                     MessageBox.Show("Erreur lors de l'installation du modèle : " + vbCrLf + ex.Message, "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     supprimerRepertoire(cheminTemp)
                     Exit Sub
