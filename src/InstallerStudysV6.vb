@@ -57,7 +57,7 @@ Public Class InstallerStudysV6
         Dim fichierClasseurCollegeSVW2010GR As String = "studys_ClasseurCollege2010SVGR.dotm"
         Dim adresseInternet As String = "http://www.studys-downloads.example/uploads/"
 
-        Dim nomUtilisateur, cheminUtilisateurWord2010, cheminWord2007, _
+        Dim nomUtilisateur, cheminUtilisateurWord2010, cheminStudysPlus, _
         cheminTemp, cheminArchive, cheminEnregistrement, cheminDestination, cheminEnregistrementClasseur, cheminArchiveClasseur, chemin, _
          adresseInstallation, adresseClasseur, nomClasseur, source As String
         Dim indice As Integer
@@ -262,9 +262,9 @@ Public Class InstallerStudysV6
             If FolderBrowserDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
                 adresseClasseur = FolderBrowserDialog1.SelectedPath
                 If Word2007.Checked = True Then
-                    cheminWord2007 = "C:\StudysPlus"
+                    cheminStudysPlus = "C:\StudysPlus"
                 Else
-                    cheminWord2007 = adresseClasseur + "\StudysPlus"
+                    cheminStudysPlus = adresseClasseur + "\StudysPlus"
                 End If
                 cheminDestination = adresseClasseur
             Else
@@ -274,9 +274,9 @@ Public Class InstallerStudysV6
         Else
         cheminDestination = cheminEnregistrement 'Cas ou Word démarre automatiquement
             If Word2007.Checked = True Then
-                cheminWord2007 = "C:\StudysPlus"
+                cheminStudysPlus = "C:\StudysPlus"
             Else
-                cheminWord2007 = cheminUtilisateurWord2010 + "\StudysPlus"
+                cheminStudysPlus = cheminUtilisateurWord2010 + "\StudysPlus"
             End If
         End If
 
@@ -300,18 +300,18 @@ Public Class InstallerStudysV6
         End If
 
 
-        'Supression du répertoire cheminWord2007 s'il existe
-        If My.Computer.FileSystem.DirectoryExists(cheminWord2007) = True Then
+        'Supression du répertoire cheminStudysPlus s'il existe
+        If My.Computer.FileSystem.DirectoryExists(cheminStudysPlus) = True Then
 
-            My.Computer.FileSystem.DeleteDirectory(cheminWord2007, Microsoft.VisualBasic.FileIO.DeleteDirectoryOption.DeleteAllContents)
+            My.Computer.FileSystem.DeleteDirectory(cheminStudysPlus, Microsoft.VisualBasic.FileIO.DeleteDirectoryOption.DeleteAllContents)
 
         End If
 
         'Création du répertoire StudysPlus
-        My.Computer.FileSystem.CreateDirectory(cheminWord2007)
+        My.Computer.FileSystem.CreateDirectory(cheminStudysPlus)
 
         'Copie work_sheet et image
-        My.Computer.FileSystem.CopyDirectory(adresseInstallation + "\" + nomClasseur + "\" + "StudysPlus", cheminWord2007, True)
+        My.Computer.FileSystem.CopyDirectory(adresseInstallation + "\" + nomClasseur + "\" + "StudysPlus", cheminStudysPlus, True)
 
         'Copie du fichier modele vers le dossier StartUp s'il existe
             If Automatique.Checked = True Then
